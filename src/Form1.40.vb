@@ -1,0 +1,491 @@
+Option Strict Off
+Option Explicit On
+Partial Friend Class Form1
+	Inherits System.Windows.Forms.Form
+	
+    '---------------------------------------------------------
+
+    Public Sub PortA_60_6F()
+        '---------------------------------------------------------
+        'Check port A 60-6F
+
+        Select Case Port02
+            ' The indicators are inverted: Enabled is True where the port bit is 0 and False where
+            ' it is 1. For 60 hex, binary 0110 0000, bits 5 and 6 are set, so only entries 5 and 6
+            ' are disabled. The high digit is always 6 in this method, so entries 5 and 6 stay
+            ' False and entries 4 and 7 stay True in every case. Only entries 0 to 3 vary,
+            ' following the low digit. Values outside 60 to 6F match no case here, so the caller
+            ' must pick the method whose range holds the value.
+            Case "60" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            ' The low digit counts upward from case to case. Entry 0 flips on every step, entry 1
+            ' every second step, entry 2 every fourth and entry 3 every eighth. Any case edited
+            ' out of this sequence would show a pattern that no longer matches its hex value.
+            Case "61" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "62" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "63" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "64" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "65" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "66" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "67" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "68" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "69" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            ' The letters A to F continue the same binary count. 6A hex is 0110 1010, so entries
+            ' 1, 3, 5 and 6 are False and the rest are True.
+            Case "6A" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "6B" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "6C" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "6D" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "6E" 'PortAA
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            ' 6F sets all four low bits, so only entries 4 and 7 remain enabled.
+            Case "6F" 'PortAA
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+        End Select 'A6
+    End Sub
+
+    ''' <summary>
+    ''' This method uses the same inverted mapping for 70 to 7F. The high digit 7 is binary 0111, so
+    ''' entries 4, 5 and 6 are False in every case and entry 7 is True. Entries 0 to 3 repeat the
+    ''' low-digit patterns of the 60 range. Values outside 70 to 7F match no case and change
+    ''' nothing.
+    ''' </summary>
+    Public Sub PortA_70_7F()
+        Select Case Port02
+            ' 70 hex is 0111 0000, so entries 0 to 3 and 7 are enabled and entries 4 to 6 are
+            ' disabled.
+            Case "70" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "71" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "72" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "73" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "74" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "75" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "76" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "77" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "78" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "79" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "7A" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "7B" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "7C" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "7D" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            Case "7E" 'PortAB
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+            ' 7F is 0111 1111, which leaves entry 7 as the only enabled indicator. That is the
+            ' fewest of any case in the three methods.
+            Case "7F" 'PortAB
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = False
+                Command_PORT00(5).Enabled = False
+                Command_PORT00(6).Enabled = False
+                Command_PORT00(7).Enabled = True
+        End Select 'AB
+    End Sub
+
+    ''' <summary>
+    ''' For 80 to 8F the high digit 8 is binary 1000. Entry 7 is False in every case, and entries 4,
+    ''' 5 and 6 are True, the reverse of the 70 range for those four entries. Entries 0 to 3 follow
+    ''' the low digit exactly as in the other two methods. Values outside 80 to 8F match no case and
+    ''' leave the indicators unchanged.
+    ''' </summary>
+    Public Sub PortA_80_8F()
+        Select Case Port02
+            ' 80 hex sets only bit 7. This is the one case in all three methods where entries 0 to
+            ' 6 are all enabled.
+            Case "80" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "81" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "82" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "83" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "84" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "85" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "86" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "87" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = True
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "88" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "89" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            ' 8A is 1000 1010, so entries 1, 3 and 7 are False. The low-digit part is the same as
+            ' in the cases for 6A and 7A.
+            Case "8A" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "8B" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = True
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "8C" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "8D" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = True
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            Case "8E" 'PortAC
+                Command_PORT00(0).Enabled = True
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+            ' 8F is 1000 1111, so entries 0 to 3 and 7 are False and entries 4 to 6 are True.
+            Case "8F" 'PortAC
+                Command_PORT00(0).Enabled = False
+                Command_PORT00(1).Enabled = False
+                Command_PORT00(2).Enabled = False
+                Command_PORT00(3).Enabled = False
+                Command_PORT00(4).Enabled = True
+                Command_PORT00(5).Enabled = True
+                Command_PORT00(6).Enabled = True
+                Command_PORT00(7).Enabled = False
+        End Select 'AB
+    End Sub
+
+End Class
