@@ -223,7 +223,7 @@ Partial Friend Class Form1
 			' digit takes the whole text "7".
 			DXL = Len(Data_Disp.Text)
 			DXL = DXL - 1
-			X = Left(Data_Disp.Text, DXL)
+			X = Microsoft.VisualBasic.Left(Data_Disp.Text, DXL)
 			If DXL = 0 Then
 				Data_DispX1.Text = "0"
 			Else
@@ -232,7 +232,7 @@ Partial Friend Class Form1
 			
 			DXR = Len(Data_Disp.Text)
 			DXR = DXR - 1
-			Y = Right(Data_Disp.Text, DXR)
+			Y = Microsoft.VisualBasic.Right(Data_Disp.Text, DXR)
 			
 			If DXR = 0 Then
 				Data_DispX2.Text = Data_Disp.Text
@@ -299,7 +299,7 @@ Partial Friend Class Form1
 		Dim DXR As Short
 		DXL = Len(Address_Disp1.Text)
 		DXL = DXL - 1
-		X_Renamed = Left(Address_Disp1.Text, DXL)
+		X_Renamed = Microsoft.VisualBasic.Left(Address_Disp1.Text, DXL)
 		If DXL = 0 Then
 			Data_DispX1.Text = "0"
 		Else
@@ -308,7 +308,7 @@ Partial Friend Class Form1
 		
 		DXR = Len(Address_Disp1.Text)
 		DXR = DXR - 1
-		Y = Right(Address_Disp1.Text, DXR)
+		Y = Microsoft.VisualBasic.Right(Address_Disp1.Text, DXR)
 		
 		If DXR = 0 Then
 			Data_DispX2.Text = Address_Disp1.Text
@@ -388,7 +388,7 @@ Partial Friend Class Form1
 		GO_FLAGE = False
 		
 	End Sub
-	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		'*******************************************************************************
 		'Find IDE for ESTABLISH one to one connection between Form & ActivX DLL of 8085 Simulator IDE
 		'*******************************************************************************

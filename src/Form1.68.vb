@@ -227,7 +227,7 @@ End Sub
 ''' <summary>
 ''' End stops the whole process at once, timers included.
 ''' </summary>
-Private Sub Form1_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs)
+Private Sub Form1_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
     End
 End Sub
 Private Sub ToggleButton1_Click()

@@ -7,8 +7,8 @@ Module Module1
     Public Ys21(20) As Short 'locira pravi broj na x skali
     Public Ys22(20) As Short 'locira pravi broj na x skali
     Public Qs(20) As Short 'trenutni broj opisa u polju
-    Private Sub Main()
-        Form1.Show()
+    Public Sub Main()
+        Application.Run(Form1)
     End Sub
     ' *** Pretvara decimalni broj u 2-cifreni HEX (ulaz:broj od 0 do 255)
     Public Function hex2(ByVal ulaz As Integer) As String
