@@ -428,7 +428,7 @@ Partial Friend Class Form1
         object1.i8085rst55()
     End Sub
 
-    Private Sub Control_Reg_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Control_Reg_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Control_Reg_Timer.Tick
         ' T counts ticks. The control-register field is refreshed from 0x1900 on every tick.
         T = T + 1
         Control_Reg.Text = Hex(object1.getmem(&H1900))
