@@ -157,7 +157,7 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Reads port &amp;H22 back on each tick and keeps its hex text in Port22.
     ''' </summary>
-    Private Sub PORT22_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PORT22_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port22_Read_Timer.Tick
         Dim P22 As String
         P22 = object1.getio(&H22)
         ' Hex drops leading zeros, so 10 becomes "A" and 26 becomes "1A".
@@ -184,7 +184,7 @@ Partial Friend Class Form1
     ''' Polls port &amp;H20 and shows it in Text2. Its bits decide whether the port &amp;H22
     ''' switches accept clicks.
     ''' </summary>
-    Private Sub PORT22_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PORT22_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port22_Timer.Tick
 
         Dim P20 As String
         P20 = object1.getio(&H20)

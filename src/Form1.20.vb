@@ -23,7 +23,7 @@ Partial Friend Class Form1
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
                     ' Switch i stores the bit weight 2^i: index 0 is &H1, index 1 is &H2, and so
                     ' on up to index 5 at &H20.
-                    Ys22(index) = &H1S
+                    Ys23(index) = &H1S
                     LED_ON_PORT_23(index).Visible = True
                     LED_OFF_PORT_23(index).Visible = False
                 Else
@@ -31,7 +31,7 @@ Partial Friend Class Form1
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                     ' OFF stores zero, and the sum below also skips every switch that is not "ON",
                     ' so both paths keep an off switch out of the port value.
-                    Ys22(index) = &H0S
+                    Ys23(index) = &H0S
                     LED_ON_PORT_23(index).Visible = False
                     LED_OFF_PORT_23(index).Visible = True
                 End If
@@ -39,13 +39,13 @@ Partial Friend Class Form1
                 If PORT_23(index).Text = "OFF" Then
                     PORT_23(index).Text = "ON"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
-                    Ys22(index) = &H2S
+                    Ys23(index) = &H2S
                     LED_ON_PORT_23(index).Visible = True
                     LED_OFF_PORT_23(index).Visible = False
                 Else
                     PORT_23(index).Text = "OFF"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                    Ys22(index) = &H0S
+                    Ys23(index) = &H0S
                     LED_ON_PORT_23(index).Visible = False
                     LED_OFF_PORT_23(index).Visible = True
                 End If
@@ -53,13 +53,13 @@ Partial Friend Class Form1
                 If PORT_23(index).Text = "OFF" Then
                     PORT_23(index).Text = "ON"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
-                    Ys22(index) = &H4S
+                    Ys23(index) = &H4S
                     LED_ON_PORT_23(index).Visible = True
                     LED_OFF_PORT_23(index).Visible = False
                 Else
                     PORT_23(index).Text = "OFF"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                    Ys22(index) = &H0S
+                    Ys23(index) = &H0S
                     LED_ON_PORT_23(index).Visible = False
                     LED_OFF_PORT_23(index).Visible = True
                 End If
@@ -68,13 +68,13 @@ Partial Friend Class Form1
                 If PORT_23(index).Text = "OFF" Then
                     PORT_23(index).Text = "ON"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
-                    Ys22(index) = &H8S
+                    Ys23(index) = &H8S
                     LED_ON_PORT_23(index).Visible = True
                     LED_OFF_PORT_23(index).Visible = False
                 Else
                     PORT_23(index).Text = "OFF"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                    Ys22(index) = &H0S
+                    Ys23(index) = &H0S
                     LED_ON_PORT_23(index).Visible = False
                     LED_OFF_PORT_23(index).Visible = True
                 End If
@@ -82,13 +82,13 @@ Partial Friend Class Form1
                 If PORT_23(index).Text = "OFF" Then
                     PORT_23(index).Text = "ON"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
-                    Ys22(index) = &H10S
+                    Ys23(index) = &H10S
                     LED_ON_PORT_23(index).Visible = True
                     LED_OFF_PORT_23(index).Visible = False
                 Else
                     PORT_23(index).Text = "OFF"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                    Ys22(index) = &H0S
+                    Ys23(index) = &H0S
                     LED_ON_PORT_23(index).Visible = False
                     LED_OFF_PORT_23(index).Visible = True
                 End If
@@ -96,13 +96,13 @@ Partial Friend Class Form1
                 If PORT_23(index).Text = "OFF" Then
                     PORT_23(index).Text = "ON"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
-                    Ys22(index) = &H20S
+                    Ys23(index) = &H20S
                     LED_ON_PORT_23(index).Visible = True
                     LED_OFF_PORT_23(index).Visible = False
                 Else
                     PORT_23(index).Text = "OFF"
                     PORT_23(index).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
-                    Ys22(index) = &H0S
+                    Ys23(index) = &H0S
                     LED_ON_PORT_23(index).Visible = False
                     LED_OFF_PORT_23(index).Visible = True
                 End If
@@ -115,14 +115,14 @@ Partial Friend Class Form1
         For intCnt As Short = 0 To 0 + 5
             ' The match is exact, and the click handler only ever writes "ON" or "OFF".
             If PORT_23(intCnt).Text = "ON" Then 'select all on state
-                c30_1 = (c30_1 + Ys22(intCnt)) 'combine individual port data to get the octave data
+                c30_1 = (c30_1 + Ys23(intCnt)) 'combine individual port data to get the octave data
             End If
         Next intCnt
         ' 35 decimal is &H23, the same port the read timer polls with getio(&H23S).
         object1.setio(35, c30_1)
     End Sub
 
-    Private Sub PORT23_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PORT23_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port23_Read_Timer.Tick
         ' getio is late-bound, so its result is converted to String here and then parsed back by
         ' CDbl. CDbl reads it as decimal text, not hex.
         Dim Port23hex As String = object1.getio(&H23S)
@@ -150,7 +150,7 @@ Partial Friend Class Form1
     ''' Polls port &amp;H20 and shows Port20 in Text2. The PortC_23_* routines select on Port20, not
     ''' on the value read here.
     ''' </summary>
-    Private Sub PORT23_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub PORT23_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port23_Timer.Tick
         Dim Port23hex As String = object1.getio(&H20S)
 
         Port23 = Hex(object1.getio(&H20S))

@@ -479,7 +479,7 @@ Partial Friend Class Form1
 	''' Runs on each timer tick. It reads port 0 and calls the Read_PortA routine named for each
 	''' block of sixteen values whose test passes.
 	''' </summary>
-	Private Sub Port00_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub Port00_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port00_Read_Timer.Tick
 		Dim Port00_State As String
 		' Port00_State is a String, so the comparisons below convert between text and numbers
 		' under Option Strict Off.

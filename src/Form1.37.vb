@@ -334,7 +334,7 @@ End Select
     ''' On each tick, this reads port 2 of the emulated machine, shows its value as hex in
     ''' Port_A_02, and then runs the range handlers below.
     ''' </summary>
-    Private Sub Port00_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Port00_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port00_Timer.Tick
 
         Dim var As String
         ' With Option Strict Off, the value from getio is converted implicitly to a String here.

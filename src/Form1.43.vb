@@ -309,7 +309,7 @@ Partial Friend Class Form1
 	''' The handler is chosen by the high hex digit: 0..15 goes to the _0_F handler, and 240..255
 	''' goes to the _F0_FF handler.
 	''' </summary>
-	Private Sub PORT01_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub PORT01_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port01_Read_Timer.Tick
 
 		Dim checkF As String
 		checkF = CStr(object1.getio(1))

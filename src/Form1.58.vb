@@ -12,7 +12,7 @@ Partial Friend Class Form1
 	Public Port01Value As String
 	
 	''' <summary>
-	''' Shows the byte in Port01Value on eight lamps, with lamp n lit when bit n of that byte is 1.
+	''' Shows the byte in Port01 on eight lamps, with lamp n lit when bit n of that byte is 1.
 	''' Only the sixteen strings E0 to EF are handled and there is no Case Else. Any other text, or
 	''' Nothing, changes no lamp and no field colour, so the previous display stays as it was.
 	''' </summary>
@@ -20,7 +20,7 @@ Partial Friend Class Form1
 		
 		'READ SW PORT B (E0-EF)
 		
-		Select Case Port01Value
+		Select Case Port01
 			' Every branch writes all eight lamp pairs, not only the bits that changed, so the
 			' result never depends on the value shown before. For example, E0 is 1110 0000, so
 			' lamps 0 to 4 are off and lamps 5, 6 and 7 are on.

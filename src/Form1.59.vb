@@ -336,7 +336,7 @@ Partial Friend Class Form1
 	''' On each tick, reads port 3 from object1, shows it in hex, and hands the value to the handler
 	''' for its block of sixteen.
 	''' </summary>
-	Private Sub PORT01_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub PORT01_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port01_Timer.Tick
 
 		' Keeps the value that getio returns, converted to String because the variable is declared
 		' that way. The comparisons below work on this variable, not on the hex text.

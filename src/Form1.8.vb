@@ -201,7 +201,7 @@ Partial Friend Class Form1
 
     End Sub
 
-    Private Sub Port21_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Port21_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port21_Read_Timer.Tick
 
         Dim HB As String
         ' HB is the port 21h value as decimal text, while Port21 is the same value in hex. For
@@ -230,7 +230,7 @@ Partial Friend Class Form1
         If 240 > HB < 255 Then Call Read_PortA_21_F0_FF()
     End Sub
 
-    Private Sub Port21_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Port21_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port21_Timer.Tick
 
         Dim HB As String
 

@@ -6,6 +6,7 @@ Module Module1
     Public Ys(20) As Short 'locira pravi broj na x skali
     Public Ys21(20) As Short 'locira pravi broj na x skali
     Public Ys22(20) As Short 'locira pravi broj na x skali
+    Public Ys23(20) As Short 'locira pravi broj na x skali
     Public Qs(20) As Short 'trenutni broj opisa u polju
     Public Sub Main()
         Application.Run(Form1)
