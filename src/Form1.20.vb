@@ -147,13 +147,12 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Polls port &amp;H20 and shows Port20 in Text2. The PortC_23_* routines select on Port20, not
-    ''' on the value read here.
+    ''' Polls port &amp;H20 into Port20, shows it in Text2, and the PortC_23_* routines select on it.
     ''' </summary>
     Private Sub PORT23_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port23_Timer.Tick
         Dim Port23hex As String = object1.getio(&H20S)
 
-        Port23 = Hex(object1.getio(&H20S))
+        Port20 = Hex(object1.getio(&H20S))
         Text2.Text = Port20
         If (&H0S > CDbl(Port23hex)) < &HFS Then
             Call PortC_23_0_F()
