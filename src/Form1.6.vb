@@ -47,7 +47,7 @@ Partial Friend Class Form1
                 DISP_4_NET.Visible = False
                 DISP_4_BLANK.Visible = False
                 DISP_4_r.Visible = False
-            Case "1"
+            Case "1", "I"
                 DISP_4_0.Visible = False
                 DISP_4_1.Visible = True
                 DISP_4_2.Visible = False
@@ -143,7 +143,7 @@ Partial Friend Class Form1
                 DISP_4_NET.Visible = False
                 DISP_4_BLANK.Visible = False
                 DISP_4_r.Visible = False
-            Case "5"
+            Case "5", "S"
                 DISP_4_0.Visible = False
                 DISP_4_1.Visible = False
                 DISP_4_2.Visible = False
@@ -563,7 +563,6 @@ Partial Friend Class Form1
                 DISP_4_DOT.Visible = False
                 DISP_4_NET.Visible = False
                 DISP_4_BLANK.Visible = True
-                DISP_4_BLANK.Visible = False
                 DISP_4_r.Visible = False
             ' Only lowercase r is listed. Under the default binary Option Compare, "R" matches no
             ' case, and position 4 keeps whatever it showed before.
@@ -1136,7 +1135,6 @@ Partial Friend Class Form1
                 DISP_3_DOT.Visible = False
                 DISP_3_NET.Visible = False
                 DISP_3_BLANK.Visible = True
-                DISP_3_BLANK.Visible = False
                 DISP_3_r.Visible = False
             ' Lowercase r only. "R" or any unlisted character leaves every DISP_3 image as it was
             ' before this call.
