@@ -110,6 +110,7 @@ Partial Friend Class Form1
                 Else
                     Address_DispX4.Text = (Right_Value2)
                 End If
+                Disply_Img_Address()
 
                 Dim Cx As String
                 Cx = Val("&H" & 11)
