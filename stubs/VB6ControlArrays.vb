@@ -3,7 +3,6 @@
 ' It holds only what the form calls: New(IContainer), SetIndex, GetIndex, the default Item,
 ' the Click event of every control in the array (raised with the clicked control as sender)
 ' and ISupportInitialize.
-Imports System.Collections.Generic
 Imports System.ComponentModel
 
 Namespace Global.Microsoft.VisualBasic.Compatibility.VB6

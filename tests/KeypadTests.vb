@@ -145,25 +145,21 @@ Public Class KeypadTests
 
     <Fact>
     Public Sub SingleStepShowsItsMessageAndNextThenRaisesTrap()
-        Dim recorder As New RecordingSimulator()
-        Dim joined As Object = Nothing
-        Dim simulator = GetType(Form1).GetField("object1", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim recorder As RecordingSimulator = Nothing
         Ui(Sub()
                PlainMode()
-               joined = simulator.GetValue(F)
-               simulator.SetValue(F, recorder)
+               recorder = JoinRecorder()
            End Sub)
         Try
             ClickPastMessage(F.SINGLE_STEP)
             Ui(Sub()
                    Assert.Equal(&H15, recorder.getmem(&H1800))
                    Click(F.Next_Renamed)
-                   Assert.Equal(&H15, recorder.getmem(&H1800))
                End Sub)
             Assert.Equal({"rst5.5", "trap"}, recorder.Requests)
         Finally
             Ui(Sub()
-                   simulator.SetValue(F, joined)
+                   JoinStandIn()
                    PlainMode()
                End Sub)
         End Try

@@ -37,6 +37,7 @@ Friend Module Panel
     End Sub
 
     Private ReadOnly Simulator As FieldInfo = GetType(Form1).GetField("object1", BindingFlags.NonPublic Or BindingFlags.Instance)
+    Private standIn As Object
 
     ''' <summary>The simulator stand-in that Form1_Load connected to.</summary>
     Public ReadOnly Property Sim As SimulatorServer
@@ -76,18 +77,26 @@ Friend Module Panel
     End Sub
 
     ''' <summary>
-    ''' Runs work on the program's thread with the form joined to a RecordingSimulator in place of
-    ''' the stand-in, then joins it back.
+    ''' Joins the form to a new RecordingSimulator in place of the stand-in; call it on the
+    ''' program's thread, and JoinStandIn after.
     ''' </summary>
+    Public Function JoinRecorder() As RecordingSimulator
+        JoinRecorder = New RecordingSimulator()
+        standIn = Simulator.GetValue(F)
+        Simulator.SetValue(F, JoinRecorder)
+    End Function
+
+    Public Sub JoinStandIn()
+        Simulator.SetValue(F, standIn)
+    End Sub
+
+    ''' <summary>Runs work on the program's thread with the form joined to a RecordingSimulator.</summary>
     Public Sub WithRecorder(ByVal work As Action(Of RecordingSimulator))
         Ui(Sub()
-               Dim joined = Simulator.GetValue(F)
-               Dim recorder As New RecordingSimulator()
-               Simulator.SetValue(F, recorder)
                Try
-                   work(recorder)
+                   work(JoinRecorder())
                Finally
-                   Simulator.SetValue(F, joined)
+                   JoinStandIn()
                End Try
            End Sub)
     End Sub
