@@ -103,14 +103,14 @@ Friend Module Panel
 End Module
 
 ''' <summary>
-''' The stand-in's memory and ports, with registers that hold set values, and a note of each reset
+''' The stand-in's memory and ports, with registers B and H that hold set values, and a note of each reset
 ''' and interrupt request the panel sends.
 ''' </summary>
 Public Class RecordingSimulator
     Inherits SimulatorServer
 
     Public ReadOnly Requests As New List(Of String)
-    Public A, B, C, D, E, Flags, H, L As Integer
+    Public B, H As Integer
 
     Public Shadows Sub i8085reset()
         Requests.Add("reset")
@@ -128,35 +128,11 @@ Public Class RecordingSimulator
         Requests.Add("trap")
     End Sub
 
-    Public Shadows Function geta() As Integer
-        Return A
-    End Function
-
     Public Shadows Function getb() As Integer
         Return B
     End Function
 
-    Public Shadows Function getc() As Integer
-        Return C
-    End Function
-
-    Public Shadows Function getd() As Integer
-        Return D
-    End Function
-
-    Public Shadows Function gete() As Integer
-        Return E
-    End Function
-
-    Public Shadows Function getf() As Integer
-        Return Flags
-    End Function
-
     Public Shadows Function geth() As Integer
         Return H
-    End Function
-
-    Public Shadows Function getl() As Integer
-        Return L
     End Function
 End Class

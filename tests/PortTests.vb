@@ -38,6 +38,14 @@ Public Class PortTests
         Return bits
     End Function
 
+    ''' <summary>Two values from each block of sixteen up to full, one routine of the form a block.</summary>
+    Private Shared Iterator Function Samples(ByVal full As Integer) As IEnumerable(Of Integer)
+        For block = 0 To full >> 4
+            Yield block * 16 + block Mod 16
+            Yield block * 16 + 15 - block Mod 16
+        Next
+    End Function
+
     Private Shared Sub AllOff(ByVal group As Group)
         For i As Short = 0 To group.Width - 1
             If group.Boxes(i).Text = "ON" Then Click(group.Switches(i))
@@ -93,15 +101,12 @@ Public Class PortTests
         Ui(Sub()
                Dim group = GroupOf(port)
                Dim full = (1 << group.Width) - 1
-               For block = 0 To full >> 4
-                   For Each low In {block Mod 16, 15 - block Mod 16}
-                       Dim value = block * 16 + low
-                       For Each written In {value Xor full, value}
-                           Sim.setio(port, written)
-                           Tick(group.ReadTimer)
-                       Next
-                       Assert.Equal(Hex(value), Hex(Lit(group)))
+               For Each value In Samples(full)
+                   For Each written In {value Xor full, value}
+                       Sim.setio(port, written)
+                       Tick(group.ReadTimer)
                    Next
+                   Assert.Equal(Hex(value), Hex(Lit(group)))
                Next
            End Sub)
     End Sub
@@ -116,16 +121,13 @@ Public Class PortTests
         Ui(Sub()
                Dim group = GroupOf(port)
                Dim full = If(port = &H23, &H3F, &HFF)
-               For block = 0 To full >> 4
-                   For Each low In {block Mod 16, 15 - block Mod 16}
-                       Dim value = block * 16 + low
-                       For Each written In {value Xor full, value}
-                           Sim.setio(group.Register, written)
-                           Tick(group.LockTimer)
-                       Next
-                       Assert.Equal(Hex(value), group.RegisterBox.Text)
-                       Assert.Equal(Hex(Free(port, value) And (1 << group.Width) - 1), Hex(Unlocked(group)))
+               For Each value In Samples(full)
+                   For Each written In {value Xor full, value}
+                       Sim.setio(group.Register, written)
+                       Tick(group.LockTimer)
                    Next
+                   Assert.Equal(Hex(value), group.RegisterBox.Text)
+                   Assert.Equal(Hex(Free(port, value) And (1 << group.Width) - 1), Hex(Unlocked(group)))
                Next
                Click(F.RESET_Renamed)
            End Sub)
