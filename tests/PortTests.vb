@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.Compatibility.VB6
 Public Class PortTests
     ''' <summary>One port's switches, lamps, timers and the register that locks its switches.</summary>
     Private Class Group
-        Public Port, Width, Register As Integer
+        Public Width, Register As Integer
         Public Switches, LampsOn, LampsOff As PictureBoxArray
         Public Boxes As TextBoxArray
         Public LockTimer, ReadTimer As System.Windows.Forms.Timer
@@ -12,11 +12,11 @@ Public Class PortTests
 
     Private Shared Function GroupOf(ByVal port As Integer) As Group
         Select Case port
-            Case 0 : Return New Group With {.Port = 0, .Width = 8, .Register = 2, .Switches = F.Command_PORT00, .LampsOn = F.LED_ON_PORT_00, .LampsOff = F.LED_OFF_PORT_00, .Boxes = F.PORT_00, .LockTimer = F.Port00_Timer, .ReadTimer = F.Port00_Read_Timer, .RegisterBox = F.Port_A_02}
-            Case 1 : Return New Group With {.Port = 1, .Width = 8, .Register = 3, .Switches = F.Command_PORT01, .LampsOn = F.LED_ON_PORT_01, .LampsOff = F.LED_OFF_PORT_01, .Boxes = F.PORT_01, .LockTimer = F.Port01_Timer, .ReadTimer = F.Port01_Read_Timer, .RegisterBox = F.Port_B_03}
-            Case &H21 : Return New Group With {.Port = &H21, .Width = 8, .Register = &H20, .Switches = F.Command_PORT21, .LampsOn = F.LED_ON_PORT_21, .LampsOff = F.LED_OFF_PORT_21, .Boxes = F.PORT_21, .LockTimer = F.Port21_Timer, .ReadTimer = F.Port21_Read_Timer, .RegisterBox = F.Text2}
-            Case &H22 : Return New Group With {.Port = &H22, .Width = 8, .Register = &H20, .Switches = F.Command_PORT22, .LampsOn = F.LED_ON_PORT_22, .LampsOff = F.LED_OFF_PORT_22, .Boxes = F.PORT_22, .LockTimer = F.Port22_Timer, .ReadTimer = F.Port22_Read_Timer, .RegisterBox = F.Text2}
-            Case Else : Return New Group With {.Port = &H23, .Width = 6, .Register = &H20, .Switches = F.Command_PORT23, .LampsOn = F.LED_ON_PORT_23, .LampsOff = F.LED_OFF_PORT_23, .Boxes = F.PORT_23, .LockTimer = F.Port23_Timer, .ReadTimer = F.Port23_Read_Timer, .RegisterBox = F.Text2}
+            Case 0 : Return New Group With {.Width = 8, .Register = 2, .Switches = F.Command_PORT00, .LampsOn = F.LED_ON_PORT_00, .LampsOff = F.LED_OFF_PORT_00, .Boxes = F.PORT_00, .LockTimer = F.Port00_Timer, .ReadTimer = F.Port00_Read_Timer, .RegisterBox = F.Port_A_02}
+            Case 1 : Return New Group With {.Width = 8, .Register = 3, .Switches = F.Command_PORT01, .LampsOn = F.LED_ON_PORT_01, .LampsOff = F.LED_OFF_PORT_01, .Boxes = F.PORT_01, .LockTimer = F.Port01_Timer, .ReadTimer = F.Port01_Read_Timer, .RegisterBox = F.Port_B_03}
+            Case &H21 : Return New Group With {.Width = 8, .Register = &H20, .Switches = F.Command_PORT21, .LampsOn = F.LED_ON_PORT_21, .LampsOff = F.LED_OFF_PORT_21, .Boxes = F.PORT_21, .LockTimer = F.Port21_Timer, .ReadTimer = F.Port21_Read_Timer, .RegisterBox = F.Text2}
+            Case &H22 : Return New Group With {.Width = 8, .Register = &H20, .Switches = F.Command_PORT22, .LampsOn = F.LED_ON_PORT_22, .LampsOff = F.LED_OFF_PORT_22, .Boxes = F.PORT_22, .LockTimer = F.Port22_Timer, .ReadTimer = F.Port22_Read_Timer, .RegisterBox = F.Text2}
+            Case Else : Return New Group With {.Width = 6, .Register = &H20, .Switches = F.Command_PORT23, .LampsOn = F.LED_ON_PORT_23, .LampsOff = F.LED_OFF_PORT_23, .Boxes = F.PORT_23, .LockTimer = F.Port23_Timer, .ReadTimer = F.Port23_Read_Timer, .RegisterBox = F.Text2}
         End Select
     End Function
 
