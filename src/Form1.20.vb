@@ -127,21 +127,21 @@ Partial Friend Class Form1
         ' CDbl. CDbl reads it as decimal text, not hex.
         Dim Port23hex As String = object1.getio(&H23S)
 
-        ' Port23 is the hex form of a second getio call, not of Port23hex.
-        Port23 = Hex(object1.getio(&H23S))
-        If (&H0S > CDbl(Port23hex)) < &HFS Then
+        ' Port23 is the hex form of Port23hex.
+        Port23 = Hex(CLng(Port23hex))
+        If CDbl(Port23hex) >= &H0S AndAlso CDbl(Port23hex) <= &HFS Then
             Call Read_PortC_23_0_F()
         End If
-        If (&H10S > CDbl(Port23hex)) < &H1FS Then
+        If CDbl(Port23hex) >= &H10S AndAlso CDbl(Port23hex) <= &H1FS Then
             Call Read_PortC_23_10_1F()
         End If
-        If (&H20S > CDbl(Port23hex)) < &H2FS Then
+        If CDbl(Port23hex) >= &H20S AndAlso CDbl(Port23hex) <= &H2FS Then
             Call Read_PortC_23_20_2F()
         End If
-        If (&H30S > CDbl(Port23hex)) < &H3FS Then
+        If CDbl(Port23hex) >= &H30S AndAlso CDbl(Port23hex) <= &H3FS Then
             Call Read_PortC_23_30_3F()
         End If
-        If (&H40S > CDbl(Port23hex)) < &HFFS Then
+        If CDbl(Port23hex) >= &H40S AndAlso CDbl(Port23hex) <= &HFFS Then
             Call Read_PortC_23_30_3F()
         End If
     End Sub
@@ -152,18 +152,18 @@ Partial Friend Class Form1
     Private Sub PORT23_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port23_Timer.Tick
         Dim Port23hex As String = object1.getio(&H20S)
 
-        Port20 = Hex(object1.getio(&H20S))
+        Port20 = Hex(CLng(Port23hex))
         Text2.Text = Port20
-        If (&H0S > CDbl(Port23hex)) < &HFS Then
+        If CDbl(Port23hex) >= &H0S AndAlso CDbl(Port23hex) <= &HFS Then
             Call PortC_23_0_F()
         End If
-        If (&H10S > CDbl(Port23hex)) < &H1FS Then
+        If CDbl(Port23hex) >= &H10S AndAlso CDbl(Port23hex) <= &H1FS Then
             Call PortC_23_10_1F()
         End If
-        If (&H20S > CDbl(Port23hex)) < &H2FS Then
+        If CDbl(Port23hex) >= &H20S AndAlso CDbl(Port23hex) <= &H2FS Then
             Call PortC_23_20_2F()
         End If
-        If (&H30S > CDbl(Port23hex)) < &H3FS Then
+        If CDbl(Port23hex) >= &H30S AndAlso CDbl(Port23hex) <= &H3FS Then
             Call PortC_23_30_3F()
         End If
     End Sub
