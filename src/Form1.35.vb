@@ -192,7 +192,7 @@ Partial Friend Class Form1
 				
 				LED_ON_PORT_00(6).Visible = True
                 LED_OFF_PORT_00(6).Visible = False
-				PORT_00(6).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				PORT_00(6).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
 				
 				LED_ON_PORT_00(7).Visible = True
                 LED_OFF_PORT_00(7).Visible = False
