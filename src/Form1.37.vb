@@ -341,72 +341,72 @@ End Select
         var = object1.getio(2)
         ' Hex gives uppercase digits with no leading zero, so 10 becomes "A" and 240 becomes "F0".
         ' Values below 16 therefore show as a single digit.
-        Port02 = Hex(object1.getio(2))
+        Port02 = Hex(CLng(var))
         Port_A_02.Text = Port02
 
-        ' These are separate If blocks, not ElseIf, so every check runs on each tick. More than
-        ' one handler can run in the same tick, always in this ascending order.
-        If &H0 > var < &HF Then
+        ' These are separate If blocks, not ElseIf, so every check runs on each tick. The
+        ' ranges do not overlap, so at most one handler runs in the same tick.
+        If var >= &H0 And var <= &HF Then
             PortA_0_F()
         End If
 
-        If &H10 > var < &H1F Then
+        If var >= &H10 And var <= &H1F Then
             PortA_10_1F()
         End If
 
-        If &H20 > var < &H2F Then
+        If var >= &H20 And var <= &H2F Then
             PortA_20_2F()
         End If
 
-        If &H30 > var < &H3F Then
+        If var >= &H30 And var <= &H3F Then
             PortA_30_3F()
         End If
 
-        If &H40 > var < &H4F Then
+        If var >= &H40 And var <= &H4F Then
             PortA_40_4F()
         End If
 
-        If &H50 > var < &H5F Then
+        If var >= &H50 And var <= &H5F Then
             PortA_50_5F()
         End If
 
-        If &H60 > var < &H6F Then
+        If var >= &H60 And var <= &H6F Then
             PortA_60_6F()
         End If
 
-        If &H70 > var < &H7F Then
+        If var >= &H70 And var <= &H7F Then
             PortA_70_7F()
         End If
 
-        If &H80 > var < &H8F Then
+        If var >= &H80 And var <= &H8F Then
             PortA_80_8F()
         End If
 
-        If &H90 > var < &H9F Then
+        If var >= &H90 And var <= &H9F Then
             PortA_90_9F()
         End If
 
-        If &HA0 > var < &HAF Then
+        If var >= &HA0 And var <= &HAF Then
             PortA_A0_AF()
         End If
 
-        If &HB0 > var < &HBF Then
+        If var >= &HB0 And var <= &HBF Then
             PortA_B0_BF()
         End If
 
-        If &HC0 > var < &HCF Then
+        If var >= &HC0 And var <= &HCF Then
             PortA_C0_CF()
         End If
 
-        If &HD0 > var < &HDF Then
+        If var >= &HD0 And var <= &HDF Then
             PortA_D0_DF()
         End If
 
-        If &HE0 > var < &HEF Then
+        If var >= &HE0 And var <= &HEF Then
             PortA_E0_EF()
         End If
 
-        If &HF0 > var < &HFF Then
+        If var >= &HF0 And var <= &HFF Then
             PortA_F0_FF()
         End If
 	End Sub
