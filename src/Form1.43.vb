@@ -312,11 +312,12 @@ Partial Friend Class Form1
 	Private Sub PORT01_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port01_Read_Timer.Tick
 
 		Dim checkF As String
-		checkF = CStr(object1.getio(1))
+		Dim ioValue As Object = object1.getio(1)
+		checkF = CStr(ioValue)
 
         ' Hex gives uppercase digits without leading zeros, so 10 becomes "A" and 240 becomes
-        ' "F0". This is a second, separate getio call from the one stored in checkF.
-        Port01 = Hex(object1.getio(1))
+        ' "F0". This uses the same getio result that is stored in checkF.
+        Port01 = Hex(ioValue)
 
 		' checkF is a String, but with Option Strict Off each comparison against a number converts
 		' it to Double, so these are numeric range tests. The ranges do not overlap, so at most
