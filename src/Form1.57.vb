@@ -139,7 +139,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_01(5).Visible = False
                 LED_ON_PORT_01(6).Visible = True
                 LED_OFF_PORT_01(6).Visible = False
-                PORT_01(6).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+                PORT_01(6).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
                 LED_ON_PORT_01(7).Visible = True
                 LED_OFF_PORT_01(7).Visible = False
 
