@@ -343,26 +343,26 @@ Partial Friend Class Form1
 		Dim Port03_read_hex As String = object1.getio(3)
 		' Hex() drops leading zeros, so 10 becomes "A" and 245 becomes "F5". Anything that matches
 		' this text against two-character strings will not see values below 16.
-		Port03 = Hex(object1.getio(3))
+		Port03 = Hex(CLng(Port03_read_hex))
 		' The text box shows the same unpadded hex as Port03.
 		Port_B_03.Text = Port03
 
-		If 0 > Port03_read_hex < 15 Then PortB_0_F()
-		If 16 > Port03_read_hex < 31 Then PortB_10_1F()
-		If 32 > Port03_read_hex < 47 Then PortB_20_2F()
-		If 48 > Port03_read_hex < 63 Then PortB_30_3F()
-		If 64 > Port03_read_hex < 79 Then PortB_40_4F()
-		If 80 > Port03_read_hex < 95 Then PortB_50_5F()
-		If 96 > Port03_read_hex < 111 Then PortB_60_6F()
-		If 112 > Port03_read_hex < 127 Then PortB_70_7F()
-		If 128 > Port03_read_hex < 143 Then PortB_80_8F()
-		If 144 > Port03_read_hex < 159 Then PortB_90_9F()
-		If 160 > Port03_read_hex < 175 Then PortB_A0_AF()
-		If 176 > Port03_read_hex < 191 Then PortB_B0_BF()
-		If 192 > Port03_read_hex < 207 Then PortB_C0_CF()
-		If 208 > Port03_read_hex < 223 Then PortB_D0_DF()
-		If 224 > Port03_read_hex < 239 Then PortB_E0_EF()
-		If 240 > Port03_read_hex < 255 Then PortB_F0_FF()
+		If Port03_read_hex >= 0 AndAlso Port03_read_hex <= 15 Then PortB_0_F()
+		If Port03_read_hex >= 16 AndAlso Port03_read_hex <= 31 Then PortB_10_1F()
+		If Port03_read_hex >= 32 AndAlso Port03_read_hex <= 47 Then PortB_20_2F()
+		If Port03_read_hex >= 48 AndAlso Port03_read_hex <= 63 Then PortB_30_3F()
+		If Port03_read_hex >= 64 AndAlso Port03_read_hex <= 79 Then PortB_40_4F()
+		If Port03_read_hex >= 80 AndAlso Port03_read_hex <= 95 Then PortB_50_5F()
+		If Port03_read_hex >= 96 AndAlso Port03_read_hex <= 111 Then PortB_60_6F()
+		If Port03_read_hex >= 112 AndAlso Port03_read_hex <= 127 Then PortB_70_7F()
+		If Port03_read_hex >= 128 AndAlso Port03_read_hex <= 143 Then PortB_80_8F()
+		If Port03_read_hex >= 144 AndAlso Port03_read_hex <= 159 Then PortB_90_9F()
+		If Port03_read_hex >= 160 AndAlso Port03_read_hex <= 175 Then PortB_A0_AF()
+		If Port03_read_hex >= 176 AndAlso Port03_read_hex <= 191 Then PortB_B0_BF()
+		If Port03_read_hex >= 192 AndAlso Port03_read_hex <= 207 Then PortB_C0_CF()
+		If Port03_read_hex >= 208 AndAlso Port03_read_hex <= 223 Then PortB_D0_DF()
+		If Port03_read_hex >= 224 AndAlso Port03_read_hex <= 239 Then PortB_E0_EF()
+		If Port03_read_hex >= 240 AndAlso Port03_read_hex <= 255 Then PortB_F0_FF()
 
 
 	End Sub
