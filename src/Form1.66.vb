@@ -53,8 +53,9 @@ Partial Friend Class Form1
 
                 Address_Disp_Timer.Enabled = False
                 ' The low address byte is shown one higher than the stored byte. For example, a
-                ' stored 0x3F is shown as "40".
-                Address_Disp1.Text = Hex(object1.getmem(&H20F6) + 1)
+                ' stored 0x3F is shown as "40", and a stored 0xFF as "0" with a carry into the
+                ' high byte.
+                Address_Disp1.Text = Hex((object1.getmem(&H20F6) + 1) And &HFF)
 
                 ' Each byte is split into two digit fields. Left takes all but the last character,
                 ' and Right takes all but the first. For a two-character hex string these are the
@@ -85,7 +86,7 @@ Partial Friend Class Form1
 
                 ' The display reads left to right as X3, X4, X1, X2, as the labels "SPH." and
                 ' "PCL." show. This byte is therefore the high half of the address.
-                Address_Disp2.Text = Hex(object1.getmem(&H20F7))
+                Address_Disp2.Text = Hex((object1.getmem(&H20F7) + (object1.getmem(&H20F6) + 1) \ 256) And &HFF)
                 Dim Len_Value3 As Short
                 Len_Value3 = Len(Address_Disp2.Text)
                 Len_Value3 = Len_Value3 - 1
@@ -182,7 +183,7 @@ Partial Friend Class Form1
                 Address_DispX2.Text = ""
 
                 Disply_Img_Address()
-                Breg = hex2(object1.getb)
+                Dreg = hex2(object1.getd)
 
             Case "4"
 

@@ -124,6 +124,9 @@ Public Class KeypadTests
                Click(F.Next_Renamed)
                Assert.Equal(&H11, Sim.getmem(&H1800))
                Assert.Equal("2 C 4 0", String.Join(" ", Shown(4), Shown(3), Shown(2), Shown(1)))
+               Sim.setmem(&H20F6, &HFF)
+               Click(F.Next_Renamed)
+               Assert.Equal("2 D 0 0", String.Join(" ", Shown(4), Shown(3), Shown(2), Shown(1)))
                Assert.True(F.Data_Disp_Timer.Enabled)
            End Sub)
     End Sub
