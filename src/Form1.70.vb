@@ -12,6 +12,7 @@ Partial Friend Class Form1
         Select Case Port21
             Case "10"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21.Item(1).Visible = True
                 LED_ON_PORT_21.Item(1).Visible = False
@@ -51,6 +52,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "12"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 ' 12 hex is 0001 0010, so bit 1 is the only low-digit bit above bit 0 that is set.
                 ' Lamp 1 is lit here, while lamps 2 and 3 stay dark.
@@ -88,6 +90,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "14"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21.Item(1).Visible = True
                 LED_ON_PORT_21.Item(1).Visible = False
@@ -124,6 +127,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "16"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_ON_PORT_21.Item(1).Visible = True
                 LED_OFF_PORT_21.Item(1).Visible = False
@@ -159,6 +163,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "18"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21.Item(1).Visible = True
                 LED_ON_PORT_21.Item(1).Visible = False
@@ -196,6 +201,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "1A"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 ' 1A hex is 0001 1010, so lamps 1 and 3 are lit among lamps 1 to 3, with lamp 2
                 ' dark.
@@ -233,6 +239,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "1C"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21.Item(1).Visible = True
                 LED_ON_PORT_21.Item(1).Visible = False
@@ -269,6 +276,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21.Item(7).Visible = False
             Case "1E"
                 LED_OFF_PORT_21.Item(0).Visible = True
+                LED_ON_PORT_21.Item(0).Visible = False
                 PORT_21.Item(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 ' 1E hex is 0001 1110, so lamps 1, 2 and 3 are all lit.
                 LED_ON_PORT_21.Item(1).Visible = True
