@@ -15,6 +15,7 @@ Partial Friend Class Form1
             ' "40" is binary 0100 0000, so bit 6 is the only bit set.
             Case "40"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -52,6 +53,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case "42"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -86,6 +88,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case "44"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -120,6 +123,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case "46"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -158,6 +162,7 @@ Partial Friend Class Form1
             ' here to "4F", bit 3 stays lit while bits 0 to 2 repeat the pattern of "40" to "47".
             Case "48"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -194,6 +199,7 @@ Partial Friend Class Form1
 
             Case "4A"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -232,6 +238,7 @@ Partial Friend Class Form1
 
             Case "4C"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -268,6 +275,7 @@ Partial Friend Class Form1
 
             Case "4E"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
