@@ -16,6 +16,7 @@ Partial Friend Class Form1
             ' example, 50h is 0101 0000, which lights lamps 4 and 6 only.
             Case Is = "50"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -56,6 +57,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case Is = "52"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -91,6 +93,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case Is = "54"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -126,6 +129,7 @@ Partial Friend Class Form1
             ' 56h is 0101 0110, so the low digit 6 lights lamps 1 and 2.
             Case Is = "56"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -161,6 +165,7 @@ Partial Friend Class Form1
             ' 58h is 0101 1000, so the low digit 8 lights lamp 3 alone.
             Case Is = "58"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -196,6 +201,7 @@ Partial Friend Class Form1
             ' 5Ah is 0101 1010, so the low digit A lights lamps 1 and 3.
             Case Is = "5A"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -230,6 +236,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case Is = "5C"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -265,6 +272,7 @@ Partial Friend Class Form1
                 LED_ON_PORT_21(7).Visible = False
             Case Is = "5E"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
