@@ -18,6 +18,7 @@ Partial Friend Class Form1
             ' lower digit.
             Case "60"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -60,6 +61,7 @@ Partial Friend Class Form1
             ' 62 hex is 0110 0010, so lamp 1 is lit along with lamps 5 and 6.
             Case "62"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -97,6 +99,7 @@ Partial Friend Class Form1
             ' 64 hex is 0110 0100, so lamp 2 is lit along with lamps 5 and 6.
             Case "64"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -133,6 +136,7 @@ Partial Friend Class Form1
 
             Case "66"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -170,6 +174,7 @@ Partial Friend Class Form1
             ' 68 hex is 0110 1000. Bit 3 is first lit here and stays lit through 6F.
             Case "68"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -206,6 +211,7 @@ Partial Friend Class Form1
 
             Case "6A"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -244,6 +250,7 @@ Partial Friend Class Form1
 
             Case "6C"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -280,6 +287,7 @@ Partial Friend Class Form1
 
             Case "6E"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
