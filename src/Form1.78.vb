@@ -10,6 +10,7 @@ Partial Friend Class Form1
         Select Case Port21
             Case "90"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 ' Only even values set this colour, and they all have bit 0 clear. Odd values
                 ' leave the box colour as it already is. FromOle reads the number as an OLE
                 ' colour, with red in the low byte, then green, then blue.
@@ -55,6 +56,7 @@ Partial Friend Class Form1
             ' the box is coloured.
             Case "92"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -91,6 +93,7 @@ Partial Friend Class Form1
 
             Case "94"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -129,6 +132,7 @@ Partial Friend Class Form1
 
             Case "96"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -167,6 +171,7 @@ Partial Friend Class Form1
             ' LEDs 0 to 3 that is lit.
             Case "98"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -203,6 +208,7 @@ Partial Friend Class Form1
 
             Case "9A"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -239,6 +245,7 @@ Partial Friend Class Form1
 
             Case "9C"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -275,6 +282,7 @@ Partial Friend Class Form1
 
             Case "9E"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(16761024)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
