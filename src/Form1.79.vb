@@ -17,6 +17,7 @@ Partial Friend Class Form1
             ' A0 is 1010 0000, so among lamps 1 to 7 only lamps 5 and 7 are lit.
             Case "A0"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 ' FromOle reads &HFFC080 in blue-green-red order, so this gives red 128, green 192
                 ' and blue 255.
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
@@ -59,6 +60,7 @@ Partial Friend Class Form1
 
             Case "A2"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -96,6 +98,7 @@ Partial Friend Class Form1
 
             Case "A4"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -133,6 +136,7 @@ Partial Friend Class Form1
 
             Case "A6"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -171,6 +175,7 @@ Partial Friend Class Form1
             ' A8 is 1010 1000. Lamp 3 is the only lit lamp from the low digit.
             Case "A8"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -208,6 +213,7 @@ Partial Friend Class Form1
             ' AA is 1010 1010. Both digits have the same pattern, so lamps 1, 3, 5 and 7 are lit.
             Case "AA"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -244,6 +250,7 @@ Partial Friend Class Form1
 
             Case "AC"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -280,6 +287,7 @@ Partial Friend Class Form1
 
             Case "AE"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC080)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
