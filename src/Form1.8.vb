@@ -207,58 +207,57 @@ Partial Friend Class Form1
         ' HB is the port 21h value as decimal text, while Port21 is the same value in hex. For
         ' example, 26 gives "26" and "1A".
         HB = CStr(object1.getio(&H21))
-        Port21 = Hex(object1.getio(&H21))
+        Port21 = Hex(CLng(HB))
 
-        If 0 > HB < 15 Then Call Read_PortA_21_0_F()
-        If 16 > HB < 31 Then Call Read_PortA_21_10_1F()
-        If 32 > HB < 47 Then Call Read_PortA_21_20_2F()
-        If 48 > HB < 63 Then Call Read_PortA_21_30_3F()
+        If Val(HB) >= 0 And Val(HB) <= 15 Then Call Read_PortA_21_0_F()
+        If Val(HB) >= 16 And Val(HB) <= 31 Then Call Read_PortA_21_10_1F()
+        If Val(HB) >= 32 And Val(HB) <= 47 Then Call Read_PortA_21_20_2F()
+        If Val(HB) >= 48 And Val(HB) <= 63 Then Call Read_PortA_21_30_3F()
 
-        If 64 > HB < 79 Then Call Read_PortA_21_40_4F()
-        If 80 > HB < 95 Then Call Read_PortA_21_50_5F()
-        If 96 > HB < 111 Then Call Read_PortA_21_60_6F()
-        If 112 > HB < 127 Then Call Read_PortA_21_70_7F()
+        If Val(HB) >= 64 And Val(HB) <= 79 Then Call Read_PortA_21_40_4F()
+        If Val(HB) >= 80 And Val(HB) <= 95 Then Call Read_PortA_21_50_5F()
+        If Val(HB) >= 96 And Val(HB) <= 111 Then Call Read_PortA_21_60_6F()
+        If Val(HB) >= 112 And Val(HB) <= 127 Then Call Read_PortA_21_70_7F()
 
-        If 128 > HB < 143 Then Call Read_PortA_21_80_8F()
-        If 144 > HB < 159 Then Call Read_PortA_21_90_9F()
-        If 160 > HB < 175 Then Call Read_PortA_21_A0_AF()
-        If 176 > HB < 191 Then Call Read_PortA_21_B0_BF()
+        If Val(HB) >= 128 And Val(HB) <= 143 Then Call Read_PortA_21_80_8F()
+        If Val(HB) >= 144 And Val(HB) <= 159 Then Call Read_PortA_21_90_9F()
+        If Val(HB) >= 160 And Val(HB) <= 175 Then Call Read_PortA_21_A0_AF()
+        If Val(HB) >= 176 And Val(HB) <= 191 Then Call Read_PortA_21_B0_BF()
 
-        If 192 > HB < 207 Then Call Read_PortA_21_C0_CF()
-        If 208 > HB < 223 Then Call Read_PortA_21_D0_DF()
-        If 224 > HB < 239 Then Call Read_PortA_21_E0_EF()
-        If 240 > HB < 255 Then Call Read_PortA_21_F0_FF()
+        If Val(HB) >= 192 And Val(HB) <= 207 Then Call Read_PortA_21_C0_CF()
+        If Val(HB) >= 208 And Val(HB) <= 223 Then Call Read_PortA_21_D0_DF()
+        If Val(HB) >= 224 And Val(HB) <= 239 Then Call Read_PortA_21_E0_EF()
+        If Val(HB) >= 240 And Val(HB) <= 255 Then Call Read_PortA_21_F0_FF()
     End Sub
 
     Private Sub Port21_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port21_Timer.Tick
 
         Dim HB As String
 
-        ' Port 20h is read twice, once for decimal text and once for hex, and both reads go
-        ' through getio.
+        ' Port 20h is read once through getio, and HB holds it as decimal text.
         HB = CStr(object1.getio(&H20))
-        Port20 = Hex(object1.getio(&H20))
+        Port20 = Hex(CLng(HB))
         ' Text2 shows port 20h in hex, without a leading zero.
         Text2.Text = Port20
-        If 0 > HB < 15 Then Call PortA_21_0_F()
-        If 16 > HB < 31 Then Call PortA_21_10_1F()
-        If 32 > HB < 47 Then Call PortA_21_20_2F()
-        If 48 > HB < 63 Then Call PortA_21_30_3F()
+        If Val(HB) >= 0 And Val(HB) <= 15 Then Call PortA_21_0_F()
+        If Val(HB) >= 16 And Val(HB) <= 31 Then Call PortA_21_10_1F()
+        If Val(HB) >= 32 And Val(HB) <= 47 Then Call PortA_21_20_2F()
+        If Val(HB) >= 48 And Val(HB) <= 63 Then Call PortA_21_30_3F()
 
-        If 64 > HB < 79 Then Call PortA_21_40_4F()
-        If 80 > HB < 95 Then Call PortA_21_50_5F()
-        If 96 > HB < 111 Then Call PortA_21_60_6F()
-        If 112 > HB < 127 Then Call PortA_21_70_7F()
+        If Val(HB) >= 64 And Val(HB) <= 79 Then Call PortA_21_40_4F()
+        If Val(HB) >= 80 And Val(HB) <= 95 Then Call PortA_21_50_5F()
+        If Val(HB) >= 96 And Val(HB) <= 111 Then Call PortA_21_60_6F()
+        If Val(HB) >= 112 And Val(HB) <= 127 Then Call PortA_21_70_7F()
 
-        If 128 > HB < 143 Then Call PortA_21_80_8F()
-        If 144 > HB < 159 Then Call PortA_21_90_9F()
-        If 160 > HB < 175 Then Call PortA_21_A0_AF()
-        If 176 > HB < 191 Then Call PortA_21_B0_BF()
+        If Val(HB) >= 128 And Val(HB) <= 143 Then Call PortA_21_80_8F()
+        If Val(HB) >= 144 And Val(HB) <= 159 Then Call PortA_21_90_9F()
+        If Val(HB) >= 160 And Val(HB) <= 175 Then Call PortA_21_A0_AF()
+        If Val(HB) >= 176 And Val(HB) <= 191 Then Call PortA_21_B0_BF()
 
-        If 192 > HB < 207 Then Call PortA_21_C0_CF()
-        If 208 > HB < 223 Then Call PortA_21_D0_DF()
-        If 224 > HB < 239 Then Call PortA_21_E0_EF()
-        If 240 > HB < 255 Then Call PortA_21_F0_FF()
+        If Val(HB) >= 192 And Val(HB) <= 207 Then Call PortA_21_C0_CF()
+        If Val(HB) >= 208 And Val(HB) <= 223 Then Call PortA_21_D0_DF()
+        If Val(HB) >= 224 And Val(HB) <= 239 Then Call PortA_21_E0_EF()
+        If Val(HB) >= 240 And Val(HB) <= 255 Then Call PortA_21_F0_FF()
     End Sub
     ''' <summary>
     ''' This sets all eight switches from bit 0 of port 20h: an even value enables them and an odd
