@@ -24,6 +24,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
 				LED_OFF_PORT_21(2).Visible = True
@@ -64,6 +65,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
 				LED_OFF_PORT_21(2).Visible = True
@@ -103,6 +105,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
 				LED_ON_PORT_21(2).Visible = True
@@ -144,6 +147,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
 				LED_ON_PORT_21(2).Visible = True
@@ -183,6 +187,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
 				LED_OFF_PORT_21(2).Visible = True
@@ -221,6 +226,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
 				LED_OFF_PORT_21(2).Visible = True
@@ -260,6 +266,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
 				LED_ON_PORT_21(2).Visible = True
@@ -298,6 +305,7 @@ Partial Friend Class Form1
 				
 				LED_OFF_PORT_21(0).Visible = True
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
+				LED_ON_PORT_21(0).Visible = False
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
 				LED_ON_PORT_21(2).Visible = True
