@@ -15,6 +15,7 @@ Partial Friend Class Form1
             ' pictures set below.
             Case Is = "C0"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 ' FromOle reads &HFFC0C0 with red in the low byte, so red = C0, green = C0, blue =
                 ' FF. That gives RGB(192, 192, 255), a pale blue. The same colour is written in
                 ' every even-value branch.
@@ -57,6 +58,7 @@ Partial Friend Class Form1
                 LED_OFF_PORT_21(7).Visible = False
             Case Is = "C2"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -91,6 +93,7 @@ Partial Friend Class Form1
                 LED_OFF_PORT_21(7).Visible = False
             Case Is = "C4"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -125,6 +128,7 @@ Partial Friend Class Form1
                 LED_OFF_PORT_21(7).Visible = False
             Case Is = "C6"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -159,6 +163,7 @@ Partial Friend Class Form1
                 LED_OFF_PORT_21(7).Visible = False
             Case Is = "C8"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -195,6 +200,7 @@ Partial Friend Class Form1
             ' shown on and lamps 0 and 2 off.
             Case Is = "CA"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
@@ -229,6 +235,7 @@ Partial Friend Class Form1
                 LED_OFF_PORT_21(7).Visible = False
             Case Is = "CC"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_OFF_PORT_21(1).Visible = True
                 LED_ON_PORT_21(1).Visible = False
@@ -263,6 +270,7 @@ Partial Friend Class Form1
                 LED_OFF_PORT_21(7).Visible = False
             Case Is = "CE"
                 LED_OFF_PORT_21(0).Visible = True
+                LED_ON_PORT_21(0).Visible = False
                 PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 LED_ON_PORT_21(1).Visible = True
                 LED_OFF_PORT_21(1).Visible = False
