@@ -18,6 +18,7 @@ Partial Friend Class Form1
             ' handled by showing its OFF picture and tinting the box.
             Case "E0"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 ' ColorTranslator.FromOle reads the value as blue, green, red from the high byte
                 ' down. &HFFC0C0 therefore gives red 192, green 192 and blue 255, which is a light
                 ' blue. Every even case uses this same tint.
@@ -61,6 +62,7 @@ Partial Friend Class Form1
             ' E2 is 1110 0010, so lamp 1 is lit among the low four.
             Case "E2"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_ON_PORT_21(1).Visible = True
                 Me.LED_OFF_PORT_21(1).Visible = False
@@ -96,6 +98,7 @@ Partial Friend Class Form1
             ' E4 is 1110 0100, so lamp 2 is lit among the low four.
             Case "E4"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_OFF_PORT_21(1).Visible = True
                 Me.LED_ON_PORT_21(1).Visible = False
@@ -131,6 +134,7 @@ Partial Friend Class Form1
                 Me.LED_OFF_PORT_21(7).Visible = False
             Case "E6"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_ON_PORT_21(1).Visible = True
                 Me.LED_OFF_PORT_21(1).Visible = False
@@ -170,6 +174,7 @@ Partial Friend Class Form1
             ' E8 is 1110 1000, so lamp 3 is lit among the low four.
             Case "E8"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_OFF_PORT_21(1).Visible = True
                 Me.LED_ON_PORT_21(1).Visible = False
@@ -205,6 +210,7 @@ Partial Friend Class Form1
             ' EA is 1110 1010, so lamps 3 and 1 are lit and lamp 0 gets the even-value treatment.
             Case "EA"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_ON_PORT_21(1).Visible = True
                 Me.LED_OFF_PORT_21(1).Visible = False
@@ -240,6 +246,7 @@ Partial Friend Class Form1
             ' EC is 1110 1100, so lamps 3 and 2 are lit among the low four.
             Case "EC"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_OFF_PORT_21(1).Visible = True
                 Me.LED_ON_PORT_21(1).Visible = False
@@ -276,6 +283,7 @@ Partial Friend Class Form1
             ' case that sets the tint.
             Case "EE"
                 Me.LED_OFF_PORT_21(0).Visible = True
+                Me.LED_ON_PORT_21(0).Visible = False
                 Me.PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
                 Me.LED_ON_PORT_21(1).Visible = True
                 Me.LED_OFF_PORT_21(1).Visible = False
