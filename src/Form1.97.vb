@@ -139,6 +139,8 @@ Partial Class Form1
                 Me.LED_OFF_PORT_22.Item(5).Visible = True
                 Me.LED_ON_PORT_22.Item(5).Visible = False
                 Me.LED_ON_PORT_22.Item(6).Visible = True
+                Me.PORT_22.Item(6).BackColor = System.Drawing.ColorTranslator.FromOle(&H8080FF)
+                Me.LED_OFF_PORT_22.Item(6).Visible = False
                 Me.LED_ON_PORT_22.Item(7).Visible = True
                 Me.LED_OFF_PORT_22.Item(7).Visible = False
 
