@@ -16,6 +16,7 @@ Partial Friend Class Form1
 			' bit 7 are off.
 			Case "70"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -58,6 +59,7 @@ Partial Friend Class Form1
 				
 			Case "72"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -95,6 +97,7 @@ Partial Friend Class Form1
 			' 74 is 0111 0100. Bit 2 is the only low bit on.
 			Case "74"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -131,6 +134,7 @@ Partial Friend Class Form1
 				
 			Case "76"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -168,6 +172,7 @@ Partial Friend Class Form1
 			' 78 is 0111 1000. Bit 3 is the only low bit on.
 			Case "78"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -205,6 +210,7 @@ Partial Friend Class Form1
 			' 7A is 0111 1010, so bits 1 and 3 are on, and bits 0 and 2 are off.
 			Case "7A"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -241,6 +247,7 @@ Partial Friend Class Form1
 				
 			Case "7C"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -277,6 +284,7 @@ Partial Friend Class Form1
 				
 			Case "7E"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False

@@ -21,6 +21,7 @@ Partial Friend Class Form1
 			Case "80"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				' FromOle reads the number as BGR, so &HFFC0C0 gives red C0, green C0, blue FF, a
 				' light blue. Only the even values 80 to 8E set this color. Odd values leave the
 				' box in whatever color it already had.
@@ -66,6 +67,7 @@ Partial Friend Class Form1
 			Case "82"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -104,6 +106,7 @@ Partial Friend Class Form1
 			Case "84"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -142,6 +145,7 @@ Partial Friend Class Form1
 			Case "86"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -181,6 +185,7 @@ Partial Friend Class Form1
 			Case "88"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -219,6 +224,7 @@ Partial Friend Class Form1
 			Case "8A"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -257,6 +263,7 @@ Partial Friend Class Form1
 			Case "8C"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -295,6 +302,7 @@ Partial Friend Class Form1
 			Case "8E"
 				
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False

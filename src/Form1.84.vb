@@ -16,10 +16,10 @@ Partial Friend Class Form1
 		Select Case Port21
 
 			' Even values have bit 0 clear. Bit 0 is shown by its dark lamp and the back color of
-			' PORT_21(0), and LED_ON_PORT_21(0) is not set here. Every even case from F0 to FE
-			' follows this pattern.
+			' PORT_21(0). Every even case from F0 to FE follows this pattern.
 			Case "F0"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				' FromOle reads &HFFC0C0 as &HBBGGRR, which gives blue FF, green C0 and red C0.
 				' The same constant is used in every even case so that all of them look alike.
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
@@ -63,6 +63,7 @@ Partial Friend Class Form1
 
 			Case "F2"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -103,6 +104,7 @@ Partial Friend Class Form1
 			Case "F4"
 
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -143,6 +145,7 @@ Partial Friend Class Form1
 			Case "F6"
 
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -182,6 +185,7 @@ Partial Friend Class Form1
 			' The low digit 8 is 1000, so bit 3 is the only one of the low four bits that is lit.
 			Case "F8"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -219,6 +223,7 @@ Partial Friend Class Form1
 
 			Case "FA"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
@@ -255,6 +260,7 @@ Partial Friend Class Form1
 
 			Case "FC"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_OFF_PORT_21(1).Visible = True
 				LED_ON_PORT_21(1).Visible = False
@@ -291,6 +297,7 @@ Partial Friend Class Form1
 
 			Case "FE"
 				LED_OFF_PORT_21(0).Visible = True
+				LED_ON_PORT_21(0).Visible = False
 				PORT_21(0).BackColor = System.Drawing.ColorTranslator.FromOle(&HFFC0C0)
 				LED_ON_PORT_21(1).Visible = True
 				LED_OFF_PORT_21(1).Visible = False
