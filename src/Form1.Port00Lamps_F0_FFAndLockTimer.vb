@@ -336,77 +336,77 @@ End Select
     ''' </summary>
     Private Sub Port00_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port00_Timer.Tick
 
-        Dim var As String
+        Dim P02 As String
         ' With Option Strict Off, the value from getio is converted implicitly to a String here.
-        var = object1.getio(2)
+        P02 = object1.getio(2)
         ' Hex gives uppercase digits with no leading zero, so 10 becomes "A" and 240 becomes "F0".
         ' Values below 16 therefore show as a single digit.
-        Port02 = Hex(CLng(var))
+        Port02 = Hex(CLng(P02))
         Port_A_02.Text = Port02
 
         ' These are separate If blocks, not ElseIf, so every check runs on each tick. The
         ' ranges do not overlap, so at most one handler runs in the same tick.
-        If var >= &H0 And var <= &HF Then
+        If P02 >= &H0 And P02 <= &HF Then
             PortA_0_F()
         End If
 
-        If var >= &H10 And var <= &H1F Then
+        If P02 >= &H10 And P02 <= &H1F Then
             PortA_10_1F()
         End If
 
-        If var >= &H20 And var <= &H2F Then
+        If P02 >= &H20 And P02 <= &H2F Then
             PortA_20_2F()
         End If
 
-        If var >= &H30 And var <= &H3F Then
+        If P02 >= &H30 And P02 <= &H3F Then
             PortA_30_3F()
         End If
 
-        If var >= &H40 And var <= &H4F Then
+        If P02 >= &H40 And P02 <= &H4F Then
             PortA_40_4F()
         End If
 
-        If var >= &H50 And var <= &H5F Then
+        If P02 >= &H50 And P02 <= &H5F Then
             PortA_50_5F()
         End If
 
-        If var >= &H60 And var <= &H6F Then
+        If P02 >= &H60 And P02 <= &H6F Then
             PortA_60_6F()
         End If
 
-        If var >= &H70 And var <= &H7F Then
+        If P02 >= &H70 And P02 <= &H7F Then
             PortA_70_7F()
         End If
 
-        If var >= &H80 And var <= &H8F Then
+        If P02 >= &H80 And P02 <= &H8F Then
             PortA_80_8F()
         End If
 
-        If var >= &H90 And var <= &H9F Then
+        If P02 >= &H90 And P02 <= &H9F Then
             PortA_90_9F()
         End If
 
-        If var >= &HA0 And var <= &HAF Then
+        If P02 >= &HA0 And P02 <= &HAF Then
             PortA_A0_AF()
         End If
 
-        If var >= &HB0 And var <= &HBF Then
+        If P02 >= &HB0 And P02 <= &HBF Then
             PortA_B0_BF()
         End If
 
-        If var >= &HC0 And var <= &HCF Then
+        If P02 >= &HC0 And P02 <= &HCF Then
             PortA_C0_CF()
         End If
 
-        If var >= &HD0 And var <= &HDF Then
+        If P02 >= &HD0 And P02 <= &HDF Then
             PortA_D0_DF()
         End If
 
-        If var >= &HE0 And var <= &HEF Then
+        If P02 >= &HE0 And P02 <= &HEF Then
             PortA_E0_EF()
         End If
 
-        If var >= &HF0 And var <= &HFF Then
+        If P02 >= &HF0 And P02 <= &HFF Then
             PortA_F0_FF()
         End If
 	End Sub

@@ -311,33 +311,32 @@ Partial Friend Class Form1
 	''' </summary>
 	Private Sub PORT01_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port01_Read_Timer.Tick
 
-		Dim checkF As String
-		Dim ioValue As Object = object1.getio(1)
-		checkF = CStr(ioValue)
+		Dim P01 As String
+		P01 = CStr(object1.getio(1))
 
         ' Hex gives uppercase digits without leading zeros, so 10 becomes "A" and 240 becomes
-        ' "F0". This uses the same getio result that is stored in checkF.
-        Port01 = Hex(ioValue)
+        ' "F0". This uses the same getio result that is stored in P01.
+        Port01 = Hex(CLng(P01))
 
-		' checkF is a String, but with Option Strict Off each comparison against a number converts
+		' P01 is a String, but with Option Strict Off each comparison against a number converts
 		' it to Double, so these are numeric range tests. The ranges do not overlap, so at most
 		' one handler runs per tick. A value below 0 or above 255 calls none of them.
-		If checkF >= 0 And checkF <= 15 Then Read_PortB_0_F()
-		If checkF >= 16 And checkF <= 31 Then Read_PortB_10_1F()
-		If checkF >= 32 And checkF <= 47 Then Read_PortB_20_2F()
-		If checkF >= 48 And checkF <= 63 Then Read_PortB_30_3F()
-		If checkF >= 64 And checkF <= 79 Then Read_PortB_40_4F()
-		If checkF >= 80 And checkF <= 95 Then Read_PortB_50_5F()
-		If checkF >= 96 And checkF <= 111 Then Read_PortB_60_6F()
-		If checkF >= 112 And checkF <= 127 Then Read_PortB_70_7F()
-		If checkF >= 128 And checkF <= 143 Then Read_PortB_80_8F()
-		If checkF >= 144 And checkF <= 159 Then Read_PortB_90_9F()
-        If checkF >= 160 And checkF <= 175 Then Read_PortB_A0_AF()
-        If checkF >= 176 And checkF <= 191 Then Read_PortB_B0_BF()
-        If checkF >= 192 And checkF <= 207 Then Read_PortB_C0_CF()
-        If checkF >= 208 And checkF <= 223 Then Read_PortB_D0_DF()
-        If checkF >= 224 And checkF <= 239 Then Read_PortB_E0_EF()
-        If checkF >= 240 And checkF <= 255 Then Read_PortB_F0_FF()
+		If P01 >= 0 And P01 <= 15 Then Read_PortB_0_F()
+		If P01 >= 16 And P01 <= 31 Then Read_PortB_10_1F()
+		If P01 >= 32 And P01 <= 47 Then Read_PortB_20_2F()
+		If P01 >= 48 And P01 <= 63 Then Read_PortB_30_3F()
+		If P01 >= 64 And P01 <= 79 Then Read_PortB_40_4F()
+		If P01 >= 80 And P01 <= 95 Then Read_PortB_50_5F()
+		If P01 >= 96 And P01 <= 111 Then Read_PortB_60_6F()
+		If P01 >= 112 And P01 <= 127 Then Read_PortB_70_7F()
+		If P01 >= 128 And P01 <= 143 Then Read_PortB_80_8F()
+		If P01 >= 144 And P01 <= 159 Then Read_PortB_90_9F()
+        If P01 >= 160 And P01 <= 175 Then Read_PortB_A0_AF()
+        If P01 >= 176 And P01 <= 191 Then Read_PortB_B0_BF()
+        If P01 >= 192 And P01 <= 207 Then Read_PortB_C0_CF()
+        If P01 >= 208 And P01 <= 223 Then Read_PortB_D0_DF()
+        If P01 >= 224 And P01 <= 239 Then Read_PortB_E0_EF()
+        If P01 >= 240 And P01 <= 255 Then Read_PortB_F0_FF()
 
 	End Sub
 End Class

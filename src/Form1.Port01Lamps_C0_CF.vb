@@ -12,12 +12,9 @@ Partial Friend Class Form1
 	''' 0, with the LED index equal to the bit number.
 	''' </summary>
 	Public Sub Read_PortB_C0_CF()
-		Dim hexAddress01 As String
-		
-		hexAddress01 = Port01
 		' There is no Case Else. Any other value, including an empty string or Nothing (which
 		' compares equal to ""), leaves every LED and colour exactly as the previous call set it.
-		Select Case hexAddress01
+		Select Case Port01
 			' C0 = 1100 0000: only bits 7 and 6 are lit.
 			Case "C0"
 				' Each bit sets both pictures of its pair, so the result does not depend on which

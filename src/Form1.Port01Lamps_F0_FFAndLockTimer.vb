@@ -340,29 +340,29 @@ Partial Friend Class Form1
 
 		' Keeps the value that getio returns, converted to String because the variable is declared
 		' that way. The comparisons below work on this variable, not on the hex text.
-		Dim Port03_read_hex As String = object1.getio(3)
+		Dim P03 As String = object1.getio(3)
 		' Hex() drops leading zeros, so 10 becomes "A" and 245 becomes "F5". Anything that matches
 		' this text against two-character strings will not see values below 16.
-		Port03 = Hex(CLng(Port03_read_hex))
+		Port03 = Hex(CLng(P03))
 		' The text box shows the same unpadded hex as Port03.
 		Port_B_03.Text = Port03
 
-		If Port03_read_hex >= 0 AndAlso Port03_read_hex <= 15 Then PortB_0_F()
-		If Port03_read_hex >= 16 AndAlso Port03_read_hex <= 31 Then PortB_10_1F()
-		If Port03_read_hex >= 32 AndAlso Port03_read_hex <= 47 Then PortB_20_2F()
-		If Port03_read_hex >= 48 AndAlso Port03_read_hex <= 63 Then PortB_30_3F()
-		If Port03_read_hex >= 64 AndAlso Port03_read_hex <= 79 Then PortB_40_4F()
-		If Port03_read_hex >= 80 AndAlso Port03_read_hex <= 95 Then PortB_50_5F()
-		If Port03_read_hex >= 96 AndAlso Port03_read_hex <= 111 Then PortB_60_6F()
-		If Port03_read_hex >= 112 AndAlso Port03_read_hex <= 127 Then PortB_70_7F()
-		If Port03_read_hex >= 128 AndAlso Port03_read_hex <= 143 Then PortB_80_8F()
-		If Port03_read_hex >= 144 AndAlso Port03_read_hex <= 159 Then PortB_90_9F()
-		If Port03_read_hex >= 160 AndAlso Port03_read_hex <= 175 Then PortB_A0_AF()
-		If Port03_read_hex >= 176 AndAlso Port03_read_hex <= 191 Then PortB_B0_BF()
-		If Port03_read_hex >= 192 AndAlso Port03_read_hex <= 207 Then PortB_C0_CF()
-		If Port03_read_hex >= 208 AndAlso Port03_read_hex <= 223 Then PortB_D0_DF()
-		If Port03_read_hex >= 224 AndAlso Port03_read_hex <= 239 Then PortB_E0_EF()
-		If Port03_read_hex >= 240 AndAlso Port03_read_hex <= 255 Then PortB_F0_FF()
+		If P03 >= 0 AndAlso P03 <= 15 Then PortB_0_F()
+		If P03 >= 16 AndAlso P03 <= 31 Then PortB_10_1F()
+		If P03 >= 32 AndAlso P03 <= 47 Then PortB_20_2F()
+		If P03 >= 48 AndAlso P03 <= 63 Then PortB_30_3F()
+		If P03 >= 64 AndAlso P03 <= 79 Then PortB_40_4F()
+		If P03 >= 80 AndAlso P03 <= 95 Then PortB_50_5F()
+		If P03 >= 96 AndAlso P03 <= 111 Then PortB_60_6F()
+		If P03 >= 112 AndAlso P03 <= 127 Then PortB_70_7F()
+		If P03 >= 128 AndAlso P03 <= 143 Then PortB_80_8F()
+		If P03 >= 144 AndAlso P03 <= 159 Then PortB_90_9F()
+		If P03 >= 160 AndAlso P03 <= 175 Then PortB_A0_AF()
+		If P03 >= 176 AndAlso P03 <= 191 Then PortB_B0_BF()
+		If P03 >= 192 AndAlso P03 <= 207 Then PortB_C0_CF()
+		If P03 >= 208 AndAlso P03 <= 223 Then PortB_D0_DF()
+		If P03 >= 224 AndAlso P03 <= 239 Then PortB_E0_EF()
+		If P03 >= 240 AndAlso P03 <= 255 Then PortB_F0_FF()
 
 
 	End Sub

@@ -203,61 +203,61 @@ Partial Friend Class Form1
 
     Private Sub Port21_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port21_Read_Timer.Tick
 
-        Dim HB As String
-        ' HB is the port 21h value as decimal text, while Port21 is the same value in hex. For
+        Dim P21 As String
+        ' P21 is the port 21h value as decimal text, while Port21 is the same value in hex. For
         ' example, 26 gives "26" and "1A".
-        HB = CStr(object1.getio(&H21))
-        Port21 = Hex(CLng(HB))
+        P21 = CStr(object1.getio(&H21))
+        Port21 = Hex(CLng(P21))
 
-        If Val(HB) >= 0 And Val(HB) <= 15 Then Call Read_PortA_21_0_F()
-        If Val(HB) >= 16 And Val(HB) <= 31 Then Call Read_PortA_21_10_1F()
-        If Val(HB) >= 32 And Val(HB) <= 47 Then Call Read_PortA_21_20_2F()
-        If Val(HB) >= 48 And Val(HB) <= 63 Then Call Read_PortA_21_30_3F()
+        If Val(P21) >= 0 And Val(P21) <= 15 Then Call Read_PortA_21_0_F()
+        If Val(P21) >= 16 And Val(P21) <= 31 Then Call Read_PortA_21_10_1F()
+        If Val(P21) >= 32 And Val(P21) <= 47 Then Call Read_PortA_21_20_2F()
+        If Val(P21) >= 48 And Val(P21) <= 63 Then Call Read_PortA_21_30_3F()
 
-        If Val(HB) >= 64 And Val(HB) <= 79 Then Call Read_PortA_21_40_4F()
-        If Val(HB) >= 80 And Val(HB) <= 95 Then Call Read_PortA_21_50_5F()
-        If Val(HB) >= 96 And Val(HB) <= 111 Then Call Read_PortA_21_60_6F()
-        If Val(HB) >= 112 And Val(HB) <= 127 Then Call Read_PortA_21_70_7F()
+        If Val(P21) >= 64 And Val(P21) <= 79 Then Call Read_PortA_21_40_4F()
+        If Val(P21) >= 80 And Val(P21) <= 95 Then Call Read_PortA_21_50_5F()
+        If Val(P21) >= 96 And Val(P21) <= 111 Then Call Read_PortA_21_60_6F()
+        If Val(P21) >= 112 And Val(P21) <= 127 Then Call Read_PortA_21_70_7F()
 
-        If Val(HB) >= 128 And Val(HB) <= 143 Then Call Read_PortA_21_80_8F()
-        If Val(HB) >= 144 And Val(HB) <= 159 Then Call Read_PortA_21_90_9F()
-        If Val(HB) >= 160 And Val(HB) <= 175 Then Call Read_PortA_21_A0_AF()
-        If Val(HB) >= 176 And Val(HB) <= 191 Then Call Read_PortA_21_B0_BF()
+        If Val(P21) >= 128 And Val(P21) <= 143 Then Call Read_PortA_21_80_8F()
+        If Val(P21) >= 144 And Val(P21) <= 159 Then Call Read_PortA_21_90_9F()
+        If Val(P21) >= 160 And Val(P21) <= 175 Then Call Read_PortA_21_A0_AF()
+        If Val(P21) >= 176 And Val(P21) <= 191 Then Call Read_PortA_21_B0_BF()
 
-        If Val(HB) >= 192 And Val(HB) <= 207 Then Call Read_PortA_21_C0_CF()
-        If Val(HB) >= 208 And Val(HB) <= 223 Then Call Read_PortA_21_D0_DF()
-        If Val(HB) >= 224 And Val(HB) <= 239 Then Call Read_PortA_21_E0_EF()
-        If Val(HB) >= 240 And Val(HB) <= 255 Then Call Read_PortA_21_F0_FF()
+        If Val(P21) >= 192 And Val(P21) <= 207 Then Call Read_PortA_21_C0_CF()
+        If Val(P21) >= 208 And Val(P21) <= 223 Then Call Read_PortA_21_D0_DF()
+        If Val(P21) >= 224 And Val(P21) <= 239 Then Call Read_PortA_21_E0_EF()
+        If Val(P21) >= 240 And Val(P21) <= 255 Then Call Read_PortA_21_F0_FF()
     End Sub
 
     Private Sub Port21_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port21_Timer.Tick
 
-        Dim HB As String
+        Dim P20 As String
 
-        ' Port 20h is read once through getio, and HB holds it as decimal text.
-        HB = CStr(object1.getio(&H20))
-        Port20 = Hex(CLng(HB))
+        ' Port 20h is read once through getio, and P20 holds it as decimal text.
+        P20 = CStr(object1.getio(&H20))
+        Port20 = Hex(CLng(P20))
         ' Text2 shows port 20h in hex, without a leading zero.
         Text2.Text = Port20
-        If Val(HB) >= 0 And Val(HB) <= 15 Then Call PortA_21_0_F()
-        If Val(HB) >= 16 And Val(HB) <= 31 Then Call PortA_21_10_1F()
-        If Val(HB) >= 32 And Val(HB) <= 47 Then Call PortA_21_20_2F()
-        If Val(HB) >= 48 And Val(HB) <= 63 Then Call PortA_21_30_3F()
+        If Val(P20) >= 0 And Val(P20) <= 15 Then Call PortA_21_0_F()
+        If Val(P20) >= 16 And Val(P20) <= 31 Then Call PortA_21_10_1F()
+        If Val(P20) >= 32 And Val(P20) <= 47 Then Call PortA_21_20_2F()
+        If Val(P20) >= 48 And Val(P20) <= 63 Then Call PortA_21_30_3F()
 
-        If Val(HB) >= 64 And Val(HB) <= 79 Then Call PortA_21_40_4F()
-        If Val(HB) >= 80 And Val(HB) <= 95 Then Call PortA_21_50_5F()
-        If Val(HB) >= 96 And Val(HB) <= 111 Then Call PortA_21_60_6F()
-        If Val(HB) >= 112 And Val(HB) <= 127 Then Call PortA_21_70_7F()
+        If Val(P20) >= 64 And Val(P20) <= 79 Then Call PortA_21_40_4F()
+        If Val(P20) >= 80 And Val(P20) <= 95 Then Call PortA_21_50_5F()
+        If Val(P20) >= 96 And Val(P20) <= 111 Then Call PortA_21_60_6F()
+        If Val(P20) >= 112 And Val(P20) <= 127 Then Call PortA_21_70_7F()
 
-        If Val(HB) >= 128 And Val(HB) <= 143 Then Call PortA_21_80_8F()
-        If Val(HB) >= 144 And Val(HB) <= 159 Then Call PortA_21_90_9F()
-        If Val(HB) >= 160 And Val(HB) <= 175 Then Call PortA_21_A0_AF()
-        If Val(HB) >= 176 And Val(HB) <= 191 Then Call PortA_21_B0_BF()
+        If Val(P20) >= 128 And Val(P20) <= 143 Then Call PortA_21_80_8F()
+        If Val(P20) >= 144 And Val(P20) <= 159 Then Call PortA_21_90_9F()
+        If Val(P20) >= 160 And Val(P20) <= 175 Then Call PortA_21_A0_AF()
+        If Val(P20) >= 176 And Val(P20) <= 191 Then Call PortA_21_B0_BF()
 
-        If Val(HB) >= 192 And Val(HB) <= 207 Then Call PortA_21_C0_CF()
-        If Val(HB) >= 208 And Val(HB) <= 223 Then Call PortA_21_D0_DF()
-        If Val(HB) >= 224 And Val(HB) <= 239 Then Call PortA_21_E0_EF()
-        If Val(HB) >= 240 And Val(HB) <= 255 Then Call PortA_21_F0_FF()
+        If Val(P20) >= 192 And Val(P20) <= 207 Then Call PortA_21_C0_CF()
+        If Val(P20) >= 208 And Val(P20) <= 223 Then Call PortA_21_D0_DF()
+        If Val(P20) >= 224 And Val(P20) <= 239 Then Call PortA_21_E0_EF()
+        If Val(P20) >= 240 And Val(P20) <= 255 Then Call PortA_21_F0_FF()
     End Sub
     ''' <summary>
     ''' This sets all eight switches from bit 0 of port 20h: an even value enables them and an odd
@@ -266,10 +266,8 @@ Partial Friend Class Form1
     ''' it was.
     ''' </summary>
     Public Sub PortA_21_0_F()
-        Dim PB As String
-        PB = Port20
         ' Hex() returns uppercase digits, so the cases "A" to "F" match its output.
-        Select Case PB
+        Select Case Port20
             ' Even digits (0, 2, 4, 6, 8, A, C, E) enable all eight switches.
             Case "0"
                 Command_PORT21(0).Enabled = True

@@ -125,23 +125,23 @@ Partial Friend Class Form1
     Private Sub PORT23_Read_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port23_Read_Timer.Tick
         ' getio is late-bound, so its result is converted to String here and then parsed back by
         ' CDbl. CDbl reads it as decimal text, not hex.
-        Dim Port23hex As String = object1.getio(&H23S)
+        Dim P23 As String = object1.getio(&H23S)
 
-        ' Port23 is the hex form of Port23hex.
-        Port23 = Hex(CLng(Port23hex))
-        If CDbl(Port23hex) >= &H0S AndAlso CDbl(Port23hex) <= &HFS Then
+        ' Port23 is the hex form of P23.
+        Port23 = Hex(CLng(P23))
+        If CDbl(P23) >= &H0S AndAlso CDbl(P23) <= &HFS Then
             Call Read_PortC_23_0_F()
         End If
-        If CDbl(Port23hex) >= &H10S AndAlso CDbl(Port23hex) <= &H1FS Then
+        If CDbl(P23) >= &H10S AndAlso CDbl(P23) <= &H1FS Then
             Call Read_PortC_23_10_1F()
         End If
-        If CDbl(Port23hex) >= &H20S AndAlso CDbl(Port23hex) <= &H2FS Then
+        If CDbl(P23) >= &H20S AndAlso CDbl(P23) <= &H2FS Then
             Call Read_PortC_23_20_2F()
         End If
-        If CDbl(Port23hex) >= &H30S AndAlso CDbl(Port23hex) <= &H3FS Then
+        If CDbl(P23) >= &H30S AndAlso CDbl(P23) <= &H3FS Then
             Call Read_PortC_23_30_3F()
         End If
-        If CDbl(Port23hex) >= &H40S AndAlso CDbl(Port23hex) <= &HFFS Then
+        If CDbl(P23) >= &H40S AndAlso CDbl(P23) <= &HFFS Then
             Call Read_PortC_23_30_3F()
         End If
     End Sub
@@ -150,20 +150,20 @@ Partial Friend Class Form1
     ''' Polls port &amp;H20 into Port20, shows it in Text2, and the PortC_23_* routines select on it.
     ''' </summary>
     Private Sub PORT23_Timer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Port23_Timer.Tick
-        Dim Port23hex As String = object1.getio(&H20S)
+        Dim P20 As String = object1.getio(&H20S)
 
-        Port20 = Hex(CLng(Port23hex))
+        Port20 = Hex(CLng(P20))
         Text2.Text = Port20
-        If CDbl(Port23hex) >= &H0S AndAlso CDbl(Port23hex) <= &HFS Then
+        If CDbl(P20) >= &H0S AndAlso CDbl(P20) <= &HFS Then
             Call PortC_23_0_F()
         End If
-        If CDbl(Port23hex) >= &H10S AndAlso CDbl(Port23hex) <= &H1FS Then
+        If CDbl(P20) >= &H10S AndAlso CDbl(P20) <= &H1FS Then
             Call PortC_23_10_1F()
         End If
-        If CDbl(Port23hex) >= &H20S AndAlso CDbl(Port23hex) <= &H2FS Then
+        If CDbl(P20) >= &H20S AndAlso CDbl(P20) <= &H2FS Then
             Call PortC_23_20_2F()
         End If
-        If CDbl(Port23hex) >= &H30S AndAlso CDbl(Port23hex) <= &H3FS Then
+        If CDbl(P20) >= &H30S AndAlso CDbl(P20) <= &H3FS Then
             Call PortC_23_30_3F()
         End If
     End Sub
