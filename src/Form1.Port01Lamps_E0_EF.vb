@@ -6,12 +6,6 @@ Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form
 	
 	''' <summary>
-	''' Holds the byte as two hex digits of text. The cases below match the whole string, so a value
-	''' such as "E" or "0E0" falls through every case.
-	''' </summary>
-	Public Port01Value As String
-	
-	''' <summary>
 	''' Shows the byte in Port01 on eight lamps, with lamp n lit when bit n of that byte is 1.
 	''' Only the sixteen strings E0 to EF are handled and there is no Case Else. Any other text, or
 	''' Nothing, changes no lamp and no field colour, so the previous display stays as it was.

@@ -15,7 +15,7 @@ Partial Friend Class Form1
         ' Index is the clicked control's position in the Command_PORT21 array. Only 0 to 7 have a
         ' case, but the port is rewritten below whatever the index is.
         Dim Index As Short = Command_PORT21.GetIndex(eventSender)
-        Dim Temp, Temp1, Temp2 As Short
+        Dim Temp, Temp1 As Short
         Select Case Index
             Case 0
                 ' The "ON"/"OFF" text is the switch state itself. The summing loop below tests

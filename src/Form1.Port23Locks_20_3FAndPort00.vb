@@ -324,7 +324,7 @@ Partial Friend Class Form1
 		' &H80).
 		Dim Index As Short = Command_PORT00.GetIndex(eventSender)
 		Dim Data_Port00 As Short
-		Dim i, j As Short
+		Dim i As Short
 		
 		Select Case Index
 			Case 0
