@@ -55,7 +55,8 @@ Partial Friend Class Form1
                 ' The low address byte is shown one higher than the stored byte. For example, a
                 ' stored 0x3F is shown as "40", and a stored 0xFF as "0" with a carry into the
                 ' high byte.
-                Address_Disp1.Text = Hex((object1.getmem(&H20F6) + 1) And &HFF)
+                Dim Next_Address As Integer = object1.getmem(&H20F7) * 256 + object1.getmem(&H20F6) + 1
+                Address_Disp1.Text = Hex(Next_Address And &HFF)
 
                 ' Each byte is split into two digit fields. Left takes all but the last character,
                 ' and Right takes all but the first. For a two-character hex string these are the
@@ -86,7 +87,7 @@ Partial Friend Class Form1
 
                 ' The display reads left to right as X3, X4, X1, X2, as the labels "SPH." and
                 ' "PCL." show. This byte is therefore the high half of the address.
-                Address_Disp2.Text = Hex((object1.getmem(&H20F7) + (object1.getmem(&H20F6) + 1) \ 256) And &HFF)
+                Address_Disp2.Text = Hex((Next_Address \ 256) And &HFF)
                 Dim Len_Value3 As Short
                 Len_Value3 = Len(Address_Disp2.Text)
                 Len_Value3 = Len_Value3 - 1
